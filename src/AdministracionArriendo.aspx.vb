@@ -57,7 +57,7 @@ Public Class AdministracionArriendo
 
         ' Set on every request, postbacks included, because each request builds a new page with a
         ' new connection object.
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db.example;User Id=YOUR_DB_USER; password=YOUR_DB_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         If Not IsPostBack Then
             LLenarComboProfesionales()
         End If

@@ -30,7 +30,7 @@ Public Class CalendarioActividades
     End Sub
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=sistema2;data source=db.example;User Id=app_user; password=<password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
     Protected Sub ImageButton4_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnBuscar.Click

@@ -64,7 +64,7 @@ Public Class ComentariosWeb
     End Sub
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db.example;User Id=app_user; password=<password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
     Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnMostrar.Click

@@ -98,7 +98,7 @@ Public Class EntradaPrincipal
 
 #End Region
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=pacientes_db;data source=db.clinica.example;User Id=app_user; password=CHANGE_ME"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
 
 
         ' The items are added only on the first load because view state restores them on

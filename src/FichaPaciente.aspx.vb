@@ -42,7 +42,7 @@ Public Class FichaPaciente
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        nuevaconexion.ConnectionString = "database=clinica_db;data source=db.example;User Id=app_user; password=<password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         TxtRut.Text = RutPaciente
 
         TxtProf.Text = NomProfesional

@@ -25,7 +25,7 @@ Public Class ImpresionAgendamiento
     End Sub
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Set on every request, because the page and its connection are recreated each time.
-        nuevaconexion.ConnectionString = ("database=alrovik_sistema2;data source=servidor-bd.example;User Id=USUARIO_BD; password=CONTRASENA_BD")
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
 End Class

@@ -34,7 +34,7 @@ Public Class Intervenciones
 
     End Sub
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = ("database=alrovik_sistema2;data source=servidor-bd.example;User Id=USUARIO_BD; password=CONTRASENA_BD")
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' The list and date are filled only on first load, and postbacks keep them through view
         ' state.
         If IsPostBack = False Then

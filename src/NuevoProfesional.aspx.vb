@@ -84,7 +84,7 @@ Public Class NuevoProfesional
 #End Region
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=sistema_db;data source=db.example;User Id=app_user; password=<password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' On postback the combo items come back from view state, so the queries run only on the
         ' first load.
         If Not IsPostBack Then

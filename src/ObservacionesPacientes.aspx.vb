@@ -92,7 +92,7 @@ Public Class ObservacionesPacientes
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' CONEXION REMOTA
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db.clinic.example;User Id=alrovik_user2; password=YOUR_DB_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' Lists are filled only on the first load, and view state keeps their items across
         ' postbacks.
         If Not IsPostBack Then

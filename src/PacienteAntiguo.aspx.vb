@@ -27,7 +27,7 @@ Public Class PacienteAntiguo
         nuevaconexion.Close()
     End Sub
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=sistema2;data source=db.example;" & "User Id=app_user; password=YOUR_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
     Public Sub VerPacienteAntiguo()
         comando.Parameters.Clear()

@@ -65,7 +65,7 @@ Public Class PermisosGrupo
     End Sub
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        nuevaconexion.ConnectionString = "database=sistema_db;data source=db.example;User Id=db_user; password=<PASSWORD>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
 
         If Not IsPostBack Then
             LLenarCombo()

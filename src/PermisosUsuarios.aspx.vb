@@ -29,7 +29,7 @@ Public Class PermisosUsuarios
     End Sub
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db.example;User Id=app_user; password=<password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' Runs on every request, postbacks included, so the grid is rebound from the whole
         ' patients table each time.
         VerPaciente()

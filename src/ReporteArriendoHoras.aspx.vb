@@ -28,8 +28,7 @@ Public Class ReporteArriendoHoras
     Friend datos As New DataSet
     Friend mipos As Integer
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db-server.example;User Id=<db-user>;" + _
-                         " password=<db-password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' Filled once. On postbacks, view state keeps the items and the selection.
         If Not Page.IsPostBack Then
             LLenarComboProfesionales()

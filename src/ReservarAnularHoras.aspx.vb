@@ -91,9 +91,7 @@ Public Class ReservarAnularHoras
     Friend mipos As Integer
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' This is set on every load because the connection object is new on every request.
-        nuevaconexion.ConnectionString =
-            "database=agenda_db;data source=db.clinica.example;" &
-            "User Id=YOUR_DB_USER; password=YOUR_DB_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' The list is filled only on the first load. On postbacks the items come back from
         ' ViewState, and filling it again would reset the chosen professional.
         If (IsPostBack = False) Then

@@ -33,7 +33,7 @@ Public Class RespaldarBaseDatos
         nuevaconexion.Close()
     End Sub
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=sistema_db;data source=db.clinica.example;User Id=app_user; password=YOUR_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
     Protected Sub BtnConectar_Click(sender As Object, e As EventArgs) Handles BtnConectar.Click

@@ -29,7 +29,7 @@ Public Class Seguridad
         nuevaconexion.Close()
     End Sub
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=sistema_db;data source=db.clinica.example;User Id=app_user; password=YOUR_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         ' Runs on every request, postbacks included, so the grid is requeried and rebound each
         ' time.
         VerPaciente()

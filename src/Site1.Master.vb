@@ -26,7 +26,7 @@ Public Class Site1
     End Sub
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = ("database=" & "alrovik_sistema2" & ";data source=" & "clinica-db.example" & ";User Id=" & "app_user" & "; password=" & "YOUR_PASSWORD")
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         LblRutUsuario.Text = RutUsuario
         ConsultaUsuario()
         ConsultarPrivilegios()
@@ -99,9 +99,9 @@ Public Class Site1
     Protected Sub DropDownList1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboPacientes.SelectedIndexChanged
 
         If (ComboPacientes.Text = "Nuevo Paciente") Then
-            Response.Redirect("NuevoPaciente.aspx")
+            Response.Redirect("EntradaPrincipal.aspx")
         ElseIf (ComboPacientes.Text = "Ver Paciente") Then
-            Response.Redirect("VerPaciente.aspx")
+            Response.Redirect("WebForm1.aspx")
         ElseIf (ComboPacientes.Text = "Pacientes Antiguos") Then
             Response.Redirect("PacienteAntiguo.aspx")
         ElseIf (ComboPacientes.Text = "Intervenciones") Then
@@ -124,15 +124,15 @@ Public Class Site1
     End Sub
     Protected Sub DropDownList6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboSeguridad.SelectedIndexChanged
         If (ComboSeguridad.Text = "Nuevo Usuario") Then
-            Response.Redirect("NuevoUsuario.aspx")
+            Response.Redirect("Usuarios.aspx")
         ElseIf (ComboSeguridad.Text = "Ver Usuario") Then
-            Response.Redirect("VerUsuario.aspx")
+            Response.Redirect("VerUsuarios.aspx")
         ElseIf (ComboSeguridad.Text = "Permisos de Grupo") Then
             Response.Redirect("PermisosGrupo.aspx")
         ElseIf (ComboSeguridad.Text = "Ver Bitácora") Then
             Response.Redirect("VerBitacora.aspx")
         ElseIf (ComboSeguridad.Text = "Actualizar Datos") Then
-            Response.Redirect("ActualizarDatos.aspx")
+            Response.Redirect("Seguridad.aspx")
         ElseIf (ComboSeguridad.Text = "Respaldar Datos") Then
             Response.Redirect("RespaldarBaseDatos.aspx")
 
@@ -163,9 +163,9 @@ Public Class Site1
     Protected Sub DropDownList3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboHoras.SelectedIndexChanged
 
         If (ComboHoras.Text = "Reservar Horas") Then
-            Response.Redirect("ReservarHoras.aspx")
+            Response.Redirect("ReservarAnularHoras.aspx")
         ElseIf (ComboHoras.Text = "Anular Horas") Then
-            Response.Redirect("AnularHoras.aspx")
+            Response.Redirect("ReservarAnularHoras.aspx")
         ElseIf (ComboHoras.Text = "Ver Citas") Then
             Response.Redirect("ReporteAgendamiento.aspx")
 
@@ -183,14 +183,14 @@ Public Class Site1
     End Sub
 
     Protected Sub ImgNuevoPaciente_Click(sender As Object, e As ImageClickEventArgs) Handles ImgNuevoPaciente.Click
-        Response.Redirect("NuevoPaciente.aspx")
+        Response.Redirect("EntradaPrincipal.aspx")
 
     End Sub
 
     Protected Sub ImgVerPacientes_Click(sender As Object, e As ImageClickEventArgs) Handles ImgVerPacientes.Click
 
 
-        Response.Redirect("VerPaciente.aspx")
+        Response.Redirect("WebForm1.aspx")
     End Sub
 
     Protected Sub ImageButton1_Click(sender As Object, e As ImageClickEventArgs) Handles ImageButton1.Click
@@ -213,11 +213,11 @@ Public Class Site1
     End Sub
 
     Protected Sub ImgAgendar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgAgendar.Click
-        Response.Redirect("ReservarHoras.aspx")
+        Response.Redirect("ReservarAnularHoras.aspx")
     End Sub
 
     Protected Sub ImgAnularHora_Click(sender As Object, e As ImageClickEventArgs) Handles ImgAnularHora.Click
-        Response.Redirect("AnularHoras.aspx")
+        Response.Redirect("ReservarAnularHoras.aspx")
 
     End Sub
 
@@ -237,12 +237,12 @@ Public Class Site1
     End Sub
 
     Protected Sub ImageButton12_Click(sender As Object, e As ImageClickEventArgs) Handles ImageButton12.Click
-        Response.Redirect("NuevoUsuario.aspx")
+        Response.Redirect("Usuarios.aspx")
 
     End Sub
 
     Protected Sub ImageButton13_Click(sender As Object, e As ImageClickEventArgs) Handles ImageButton13.Click
-        Response.Redirect("VerUsuario.aspx")
+        Response.Redirect("VerUsuarios.aspx")
 
     End Sub
 

@@ -49,7 +49,7 @@ Public Class Usuarios
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
 
-        nuevaconexion.ConnectionString = "database=sistema2;data source=db-server.example;User Id=DB_USER; password=DB_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         If Not IsPostBack Then
             controles(True, False)
             LLenarComboProfesional()

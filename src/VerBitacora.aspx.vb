@@ -34,7 +34,7 @@ Public Class VerBitacora
     End Sub
 
     Protected Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        nuevaconexion.ConnectionString = "database=sistema2;data source=db.example;User Id=app_user2; password=YOUR_DB_PASSWORD"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
     Sub LLenarComboUsuario()

@@ -43,7 +43,7 @@ Public Class VerProfesional
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db.example;User Id=app_user; password=PASSWORD_PLACEHOLDER"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
 
     End Sub
 

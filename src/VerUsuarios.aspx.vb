@@ -35,8 +35,7 @@ Public Class VerUsuario
 
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Me.nuevaconexion.ConnectionString =
-       "database=app_db;data source=db.example;User Id=app_user; password=<password>"
+        Me.nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
 
         VerUsuarios()
     End Sub

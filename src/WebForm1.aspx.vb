@@ -76,7 +76,7 @@ Public Class WebForm1
 
         ' Set on every request before any handler uses it, because Load runs before postback
         ' events.
-        nuevaconexion.ConnectionString = "database=alrovik_sistema2;data source=db.example;User Id=app_user; password=<password>"
+        nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
         lblMsg.Visible = False
 
     End Sub

@@ -1,0 +1,231 @@
+Imports System.Data
+Imports System.IO
+Imports System.Net
+Imports System.Net.Http
+Imports System.Text.RegularExpressions
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+' Module1's fields are shared by every request, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the running site over HTTP as a browser does: it keeps the last page, posts its form
+''' back with the hidden fields and the controls' values, and follows redirects.
+''' </summary>
+Public Class Navegador
+    Public Const Sitio As String = "http://127.0.0.1:8080/"
+    Public Const Conexion As String = "database=alrovik_sistema2;data source=127.0.0.1;User Id=alrovik;password=alrovik;SslMode=None;AllowUserVariables=true"
+
+    Private ReadOnly cliente As New HttpClient()
+    Private ReadOnly valores As New Dictionary(Of String, String)
+    Private ReadOnly archivos As New Dictionary(Of String, (Nombre As String, Contenido As Byte()))
+    Public Html As String
+    Public Direccion As Uri
+
+    ''' <summary>Empties the database and loads the schema and the test data again.</summary>
+    Public Shared Sub Reiniciar()
+        Dim tablas As New List(Of String)
+        For Each fila As DataRow In Consultar("SELECT table_name FROM information_schema.tables WHERE table_schema = DATABASE()").Rows
+            tablas.Add(CStr(fila(0)))
+        Next
+        For Each tabla In tablas
+            Ejecutar("DROP TABLE `" & tabla & "`")
+        Next
+        Dim carpeta = AppContext.BaseDirectory
+        Ejecutar(File.ReadAllText(Path.Combine(carpeta, "alrovik.sql")))
+        Ejecutar(File.ReadAllText(Path.Combine(carpeta, "data.sql")))
+    End Sub
+
+    Public Shared Sub Ejecutar(sql As String, ParamArray valores() As Object)
+        Consultar(sql, valores)
+    End Sub
+
+    Public Shared Function Consultar(sql As String, ParamArray valores() As Object) As DataTable
+        Using cn As New MySqlConnection(Conexion), cmd As New MySqlCommand(sql, cn)
+            For n = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & n, valores(n))
+            Next
+            Dim tabla As New DataTable
+            cn.Open()
+            Using lector = cmd.ExecuteReader()
+                tabla.Load(lector)
+            End Using
+            Return tabla
+        End Using
+    End Function
+
+    Public Function Abrir(pagina As String) As String
+        Return Leer(cliente.GetAsync(Sitio & pagina).Result)
+    End Function
+
+    ''' <summary>Opens the home page and logs in; the master then knows the user.</summary>
+    Public Sub Ingresar(usuario As String, clave As String)
+        Abrir("PaginaPrincipal.aspx")
+        Escribir("TxtUsuario", usuario)
+        Escribir("TxtClave", clave)
+        Boton("BtnIngresar")
+    End Sub
+
+    Private Function Leer(respuesta As HttpResponseMessage) As String
+        Html = respuesta.Content.ReadAsStringAsync().Result
+        Direccion = respuesta.RequestMessage.RequestUri
+        Assert.True(respuesta.IsSuccessStatusCode, CInt(respuesta.StatusCode) & " " & Direccion.ToString() & vbLf & Html)
+        valores.Clear()
+        archivos.Clear()
+        For Each m As Match In Regex.Matches(Html, "<input\b[^>]*>", RegexOptions.IgnoreCase)
+            Dim a = Atributos(m.Value)
+            Dim tipo = If(a.ContainsKey("type"), a("type").ToLower(), "text")
+            If Not a.ContainsKey("name") OrElse a.ContainsKey("disabled") Then Continue For
+            If {"submit", "image", "button", "file", "reset"}.Contains(tipo) Then Continue For
+            If (tipo = "checkbox" OrElse tipo = "radio") AndAlso Not a.ContainsKey("checked") Then Continue For
+            valores(a("name")) = If(a.ContainsKey("value"), a("value"), "")
+        Next
+        For Each m As Match In Regex.Matches(Html, "<select\b([^>]*)>(.*?)</select>", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
+            Dim a = Atributos(m.Groups(1).Value)
+            If a.ContainsKey("disabled") Then Continue For
+            Dim elegido As String = Nothing
+            For Each o In Opciones(m.Groups(2).Value)
+                If elegido Is Nothing OrElse o.Elegida Then elegido = o.Valor
+                If o.Elegida Then Exit For
+            Next
+            If elegido IsNot Nothing Then valores(a("name")) = elegido
+        Next
+        For Each m As Match In Regex.Matches(Html, "<textarea\b([^>]*)>(.*?)</textarea>", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
+            Dim a = Atributos(m.Groups(1).Value)
+            If Not a.ContainsKey("disabled") Then valores(a("name")) = WebUtility.HtmlDecode(m.Groups(2).Value.TrimStart(ChrW(13), ChrW(10)))
+        Next
+        Return Html
+    End Function
+
+    Private Shared Function Atributos(etiqueta As String) As Dictionary(Of String, String)
+        Dim a As New Dictionary(Of String, String)
+        For Each m As Match In Regex.Matches(etiqueta, "([\w-]+)(?:=""([^""]*)"")?")
+            a(m.Groups(1).Value.ToLower()) = WebUtility.HtmlDecode(m.Groups(2).Value)
+        Next
+        Return a
+    End Function
+
+    Private Shared Iterator Function Opciones(html As String) As IEnumerable(Of (Valor As String, Texto As String, Elegida As Boolean))
+        For Each m As Match In Regex.Matches(html, "<option\b([^>]*)>(.*?)</option>", RegexOptions.Singleline)
+            Dim a = Atributos(m.Groups(1).Value)
+            Dim texto = WebUtility.HtmlDecode(m.Groups(2).Value)
+            Yield (If(a.ContainsKey("value"), a("value"), texto), texto, a.ContainsKey("selected"))
+        Next
+    End Function
+
+    ''' <summary>The full name of the control whose ID is id (its UniqueID).</summary>
+    Public Function Nombre(id As String) As String
+        Dim m = Regex.Match(Html, "name=""((?:\w+\$)*" & Regex.Escape(id) & ")""")
+        If m.Success Then Return m.Groups(1).Value
+        ' Grids, calendars and LinkButtons have no name: their ClientID is the UniqueID with _ for $.
+        m = Regex.Match(Html, "id=""((?:\w+_)*" & Regex.Escape(id) & ")""")
+        Assert.True(m.Success, "No hay control " & id & " en " & Direccion.ToString())
+        Return m.Groups(1).Value.Replace("_", "$")
+    End Function
+
+    ''' <summary>The text a control shows: a box's value, a list's chosen item, a label's text.</summary>
+    Public Function Texto(id As String) As String
+        Dim m = Regex.Match(Html, "<(span|input|textarea|select)\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>", RegexOptions.IgnoreCase)
+        If Not m.Success Then Return Nothing
+        Dim etiqueta = m.Groups(1).Value.ToLower()
+        If etiqueta = "input" Then
+            Dim nombreCampo = Atributos(m.Value)("name")
+            Return If(valores.ContainsKey(nombreCampo), valores(nombreCampo), Atributos(m.Value).GetValueOrDefault("value", ""))
+        End If
+        Dim fin = Html.IndexOf("</" & etiqueta, m.Index + m.Length, StringComparison.OrdinalIgnoreCase)
+        Dim interior = Html.Substring(m.Index + m.Length, fin - m.Index - m.Length)
+        If etiqueta = "select" Then
+            Dim elegida = Opciones(interior).Where(Function(o) o.Elegida).Select(Function(o) o.Texto).FirstOrDefault()
+            Return If(elegida, Opciones(interior).Select(Function(o) o.Texto).FirstOrDefault())
+        End If
+        Return WebUtility.HtmlDecode(Regex.Replace(interior, "<[^>]*>", "")).Trim()
+    End Function
+
+    ''' <summary>The item texts of a list.</summary>
+    Public Function Items(id As String) As List(Of String)
+        Dim m = Regex.Match(Html, "<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
+        Assert.True(m.Success, "No hay lista " & id)
+        Return Opciones(m.Groups(1).Value).Select(Function(o) o.Texto).ToList()
+    End Function
+
+    ''' <summary>Whether the control is rendered disabled.</summary>
+    Public Function Deshabilitado(id As String) As Boolean
+        Dim m = Regex.Match(Html, "<\w+\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>")
+        Return m.Success AndAlso Regex.IsMatch(m.Value, "\bdisabled\b")
+    End Function
+
+    Public Sub Escribir(id As String, texto As String)
+        valores(Nombre(id)) = texto
+    End Sub
+
+    ''' <summary>Chooses the item whose text is texto, as a user does in the list.</summary>
+    Public Sub Elegir(id As String, texto As String)
+        Dim m = Regex.Match(Html, "<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
+        Assert.True(m.Success, "No hay lista " & id)
+        Dim opcion = Opciones(m.Groups(1).Value).Where(Function(o) o.Texto = texto).ToList()
+        Assert.True(opcion.Count > 0, "La lista " & id & " no tiene " & texto)
+        valores(Nombre(id)) = opcion(0).Valor
+    End Sub
+
+    Public Sub Adjuntar(id As String, nombreArchivo As String, contenido As Byte())
+        archivos(Nombre(id)) = (nombreArchivo, contenido)
+    End Sub
+
+    ''' <summary>Clicks a button.</summary>
+    Public Function Boton(id As String) As String
+        Dim nombreBoton = Nombre(id)
+        Dim m = Regex.Match(Html, "<input\b[^>]*name=""" & Regex.Escape(nombreBoton) & """[^>]*>")
+        Return Enviar({(nombreBoton, Atributos(m.Value).GetValueOrDefault("value", ""))})
+    End Function
+
+    ''' <summary>Clicks an ImageButton, which posts the point clicked.</summary>
+    Public Function Imagen(id As String) As String
+        Dim nombreBoton = Nombre(id)
+        Return Enviar({(nombreBoton & ".x", "5"), (nombreBoton & ".y", "5")})
+    End Function
+
+    ''' <summary>A postback through __doPostBack: LinkButtons, AutoPostBack lists, grids, calendars.</summary>
+    Public Function Evento(id As String, Optional argumento As String = "") As String
+        Return Enviar({("__EVENTTARGET", Nombre(id)), ("__EVENTARGUMENT", argumento)})
+    End Function
+
+    ''' <summary>Chooses an item of an AutoPostBack list.</summary>
+    Public Function ElegirYEnviar(id As String, texto As String) As String
+        Elegir(id, texto)
+        Return Evento(id)
+    End Function
+
+    Public Function Seleccionar(grilla As String, fila As Integer) As String
+        Return Evento(grilla, "Select$" & fila)
+    End Function
+
+    ''' <summary>Clicks a day of a Calendar.</summary>
+    Public Function Dia(calendario As String, fecha As Date) As String
+        Return Evento(calendario, (fecha - New Date(2000, 1, 1)).Days.ToString())
+    End Function
+
+    Private Function Enviar(extra As IEnumerable(Of (String, String))) As String
+        Dim campos = valores.Where(Function(v) v.Key <> "__EVENTTARGET" AndAlso v.Key <> "__EVENTARGUMENT").
+            Select(Function(v) (v.Key, v.Value)).ToList()
+        Dim evento = extra.Any(Function(c) c.Item1 = "__EVENTTARGET")
+        If Not evento Then campos.AddRange({("__EVENTTARGET", ""), ("__EVENTARGUMENT", "")})
+        campos.AddRange(extra)
+        Dim accion = Regex.Match(Html, "<form\b[^>]*action=""([^""]*)""").Groups(1).Value
+        Dim destino = New Uri(Direccion, WebUtility.HtmlDecode(accion))
+        Dim contenido As HttpContent
+        If archivos.Count = 0 Then
+            contenido = New FormUrlEncodedContent(campos.Select(Function(c) New KeyValuePair(Of String, String)(c.Item1, c.Item2)))
+        Else
+            Dim partes As New MultipartFormDataContent()
+            For Each c In campos
+                partes.Add(New StringContent(c.Item2), c.Item1)
+            Next
+            For Each f In archivos
+                partes.Add(New ByteArrayContent(f.Value.Contenido), f.Key, f.Value.Nombre)
+            Next
+            contenido = partes
+        End If
+        Return Leer(cliente.PostAsync(destino, contenido).Result)
+    End Function
+End Class
