@@ -37,7 +37,7 @@ Public Class VerUsuario
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
 
-        VerUsuarios()
+        If Not IsPostBack Then VerUsuarios()
     End Sub
 #Region "Mostrar"
     Sub VerUsuarios()

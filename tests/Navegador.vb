@@ -114,19 +114,25 @@ Public Class Navegador
         Next
     End Function
 
+    ''' <summary>The last match in the page: the content page's controls come after the master's.</summary>
+    Private Function Ultimo(patron As String, Optional opciones As RegexOptions = RegexOptions.None) As Match
+        Dim todos = Regex.Matches(Html, patron, opciones)
+        Return If(todos.Count > 0, todos(todos.Count - 1), Match.Empty)
+    End Function
+
     ''' <summary>The full name of the control whose ID is id (its UniqueID).</summary>
     Public Function Nombre(id As String) As String
-        Dim m = Regex.Match(Html, "name=""((?:\w+\$)*" & Regex.Escape(id) & ")""")
+        Dim m = Ultimo("name=""((?:\w+\$)*" & Regex.Escape(id) & ")""")
         If m.Success Then Return m.Groups(1).Value
         ' Grids, calendars and LinkButtons have no name: their ClientID is the UniqueID with _ for $.
-        m = Regex.Match(Html, "id=""((?:\w+_)*" & Regex.Escape(id) & ")""")
+        m = Ultimo("id=""((?:\w+_)*" & Regex.Escape(id) & ")""")
         Assert.True(m.Success, "No hay control " & id & " en " & Direccion.ToString())
         Return m.Groups(1).Value.Replace("_", "$")
     End Function
 
     ''' <summary>The text a control shows: a box's value, a list's chosen item, a label's text.</summary>
     Public Function Texto(id As String) As String
-        Dim m = Regex.Match(Html, "<(span|input|textarea|select)\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>", RegexOptions.IgnoreCase)
+        Dim m = Ultimo("<(span|input|textarea|select)\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>", RegexOptions.IgnoreCase)
         If Not m.Success Then Return Nothing
         Dim etiqueta = m.Groups(1).Value.ToLower()
         If etiqueta = "input" Then
@@ -144,14 +150,14 @@ Public Class Navegador
 
     ''' <summary>The item texts of a list.</summary>
     Public Function Items(id As String) As List(Of String)
-        Dim m = Regex.Match(Html, "<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
+        Dim m = Ultimo("<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
         Assert.True(m.Success, "No hay lista " & id)
         Return Opciones(m.Groups(1).Value).Select(Function(o) o.Texto).ToList()
     End Function
 
     ''' <summary>Whether the control is rendered disabled.</summary>
     Public Function Deshabilitado(id As String) As Boolean
-        Dim m = Regex.Match(Html, "<\w+\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>")
+        Dim m = Ultimo("<\w+\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>")
         Return m.Success AndAlso Regex.IsMatch(m.Value, "\bdisabled\b")
     End Function
 
@@ -161,7 +167,7 @@ Public Class Navegador
 
     ''' <summary>Chooses the item whose text is texto, as a user does in the list.</summary>
     Public Sub Elegir(id As String, texto As String)
-        Dim m = Regex.Match(Html, "<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
+        Dim m = Ultimo("<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
         Assert.True(m.Success, "No hay lista " & id)
         Dim opcion = Opciones(m.Groups(1).Value).Where(Function(o) o.Texto = texto).ToList()
         Assert.True(opcion.Count > 0, "La lista " & id & " no tiene " & texto)
