@@ -132,7 +132,7 @@ Public Class AdministracionArriendo
     Protected Sub GridHoras_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GridHoras.SelectedIndexChanged
         ' Cell 1 holds the professional name; it is copied into the combo before Mostrar so the
         ' query filters on it.
-        ComboProfesionales.Text = GridHoras.SelectedRow.Cells(1).Text.ToString
+        ComboProfesionales.Text = Server.HtmlDecode(GridHoras.SelectedRow.Cells(1).Text)
         Mostrar()
         MostrarHora(0)
         controles(False, True)

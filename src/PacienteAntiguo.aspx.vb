@@ -59,7 +59,7 @@ Public Class PacienteAntiguo
         End If
     End Sub
     Protected Sub DataPaciente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DataPaciente.SelectedIndexChanged
-        TxtNom.Text = DataPaciente.SelectedRow.Cells(2).Text.ToString
+        TxtNom.Text = Server.HtmlDecode(DataPaciente.SelectedRow.Cells(2).Text)
     End Sub
     Public Sub EliminarRegistro()
         comando.Parameters.Clear()

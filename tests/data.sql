@@ -5,7 +5,7 @@ INSERT INTO usuarios VALUES
   ('22222222-2', 'Berta Soto', 'berta@example.com', 'secretaria', 'clave', '', 'Secretaria');
 INSERT INTO paciente_antiguo VALUES
   ('5555555-5', 'Carlos', 'Rojas'),
-  ('6666666-6', 'Camila', 'Díaz');
+  ('6666666-6', 'Cristóbal', 'Díaz');
 INSERT INTO bitacora VALUES
   ('admin', 'alta paciente', '12/1/2026', '10:00'),
   ('admin', 'baja paciente', '12/1/2026', '11:00'),
