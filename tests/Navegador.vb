@@ -21,6 +21,7 @@ Public Class Navegador
     Private ReadOnly valores As New Dictionary(Of String, String)
     Private ReadOnly archivos As New Dictionary(Of String, (Nombre As String, Contenido As Byte()))
     Public Html As String
+    Private codificacion As Text.Encoding = Text.Encoding.UTF8
     Public Direccion As Uri
 
     ''' <summary>Empties the database and loads the schema and the test data again.</summary>
@@ -68,7 +69,11 @@ Public Class Navegador
     End Sub
 
     Private Function Leer(respuesta As HttpResponseMessage) As String
-        Html = respuesta.Content.ReadAsStringAsync().Result
+        ' The page says its encoding in its meta tag; the browser posts the form back in the same one.
+        Dim bytes = respuesta.Content.ReadAsByteArrayAsync().Result
+        Dim meta = Regex.Match(Text.Encoding.ASCII.GetString(bytes), "<meta charset=""([^""]+)""")
+        codificacion = If(meta.Success, Text.Encoding.GetEncoding(meta.Groups(1).Value), Text.Encoding.UTF8)
+        Html = codificacion.GetString(bytes)
         Direccion = respuesta.RequestMessage.RequestUri
         Assert.True(respuesta.IsSuccessStatusCode, CInt(respuesta.StatusCode) & " " & Direccion.ToString() & vbLf & Html)
         valores.Clear()
@@ -221,16 +226,27 @@ Public Class Navegador
         Dim destino = New Uri(Direccion, WebUtility.HtmlDecode(accion))
         Dim contenido As HttpContent
         If archivos.Count = 0 Then
-            contenido = New FormUrlEncodedContent(campos.Select(Function(c) New KeyValuePair(Of String, String)(c.Item1, c.Item2)))
+            contenido = New ByteArrayContent(Text.Encoding.ASCII.GetBytes(String.Join("&", campos.Select(Function(c) Web.HttpUtility.UrlEncode(c.Item1, codificacion) & "=" & Web.HttpUtility.UrlEncode(c.Item2, codificacion)))))
+            contenido.Headers.TryAddWithoutValidation("Content-Type", "application/x-www-form-urlencoded")
         Else
-            Dim partes As New MultipartFormDataContent()
+            ' Written by hand as a browser does: names such as TxtAño go raw, in the page's encoding.
+            Dim limite = "----alrovik" & Guid.NewGuid().ToString("N")
+            Dim cuerpo As New MemoryStream()
+            Dim escribirTexto = Sub(t As String)
+                                    Dim b = codificacion.GetBytes(t)
+                                    cuerpo.Write(b, 0, b.Length)
+                                End Sub
             For Each c In campos
-                partes.Add(New StringContent(c.Item2), c.Item1)
+                escribirTexto("--" & limite & vbCrLf & "Content-Disposition: form-data; name=""" & c.Item1 & """" & vbCrLf & vbCrLf & c.Item2 & vbCrLf)
             Next
             For Each f In archivos
-                partes.Add(New ByteArrayContent(f.Value.Contenido), f.Key, f.Value.Nombre)
+                escribirTexto("--" & limite & vbCrLf & "Content-Disposition: form-data; name=""" & f.Key & """; filename=""" & f.Value.Nombre & """" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & vbCrLf)
+                cuerpo.Write(f.Value.Contenido, 0, f.Value.Contenido.Length)
+                escribirTexto(vbCrLf)
             Next
-            contenido = partes
+            escribirTexto("--" & limite & "--" & vbCrLf)
+            contenido = New ByteArrayContent(cuerpo.ToArray())
+            contenido.Headers.TryAddWithoutValidation("Content-Type", "multipart/form-data; boundary=" & limite)
         End If
         Return Leer(cliente.PostAsync(destino, contenido).Result)
     End Function
