@@ -145,9 +145,15 @@ Public Class ProfesionalesTests
 
     <Fact>
     Public Sub ReservarAvisaIdUsadoCamposYFechaNoCreada()
+        web.Abrir("ReservarAnularHoras.aspx")
+        web.Imagen("ImgBtnBuscar")
+        Assert.Contains("alert(""Complete los Campos Requeridos"")", web.Html)
         InsertarProfesionales()
         Navegador.Ejecutar("INSERT INTO agendamiento (id_agendamiento) VALUES (1)")
         web.Abrir("ReservarAnularHoras.aspx")
+        web.Escribir("TxtPaciente", "1-1")
+        web.Imagen("BtnPaciente")
+        Assert.Equal("No Existe Paciente con ese Rut", web.Texto("LblMsg"))
         web.Dia("Calendar1", New Date(2026, 12, 17))
         web.Imagen("ImgBtnBuscar")
         Assert.Equal("Esta fecha aún no ha Sido Creada", web.Texto("LblMsg"))

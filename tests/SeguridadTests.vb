@@ -82,6 +82,8 @@ Public Class SeguridadTests
         Assert.Equal("No existe usuario con ese criterio", web.Texto("LblMsg"))
         web.Imagen("ImgBtnEliminar")
         Assert.Equal("Seleccione el Usuario que desea Eliminar", web.Texto("LblMsg"))
+        web.Imagen("ImgBtnGuardar")
+        Assert.Equal("Complete la Información que Falta", web.Texto("LblMsg"))
     End Sub
 
     <Fact>
