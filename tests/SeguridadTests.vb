@@ -120,7 +120,7 @@ Public Class SeguridadTests
         Assert.Equal({"accion", "usuario", "dia", "hora"}, web.Items("ComboUsuario"))
         web.Dia("Calendar2", New Date(2026, 12, 1))
         Dim fecha = web.Texto("TxtFecha")
-        Navegador.Ejecutar("UPDATE bitacora SET dia = @p0 WHERE dia = '12/1/2026'", fecha)
+        Navegador.Ejecutar("UPDATE bitacora SET dia = @p0 WHERE dia = '12/01/2026'", fecha)
         web.Elegir("ComboUsuario", "accion")
         web.Escribir("TxtAccion", "alta")
         web.Imagen("ImgBtnBuscar")

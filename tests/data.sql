@@ -7,6 +7,6 @@ INSERT INTO paciente_antiguo VALUES
   ('5555555-5', 'Carlos', 'Rojas'),
   ('6666666-6', 'Cristóbal', 'Díaz');
 INSERT INTO bitacora VALUES
-  ('admin', 'alta paciente', '12/1/2026', '10:00'),
-  ('admin', 'baja paciente', '12/1/2026', '11:00'),
-  ('secretaria', 'alta profesional', '12/2/2026', '09:00');
+  ('admin', 'alta paciente', '12/01/2026', '10:00'),
+  ('admin', 'baja paciente', '12/01/2026', '11:00'),
+  ('secretaria', 'alta profesional', '12/02/2026', '09:00');
