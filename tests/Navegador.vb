@@ -56,6 +56,11 @@ Public Class Navegador
         End Using
     End Function
 
+    ''' <summary>The first row of a query, each value as text.</summary>
+    Public Shared Function Fila(sql As String, ParamArray valores() As Object) As String()
+        Return Consultar(sql, valores).Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray()
+    End Function
+
     Public Function Abrir(pagina As String) As String
         Return Leer(cliente.GetAsync(Sitio & pagina).Result)
     End Function
@@ -155,9 +160,13 @@ Public Class Navegador
 
     ''' <summary>The item texts of a list.</summary>
     Public Function Items(id As String) As List(Of String)
+        Return OpcionesDe(id).Select(Function(o) o.Texto).ToList()
+    End Function
+
+    Private Function OpcionesDe(id As String) As IEnumerable(Of (Valor As String, Texto As String, Elegida As Boolean))
         Dim m = Ultimo("<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
         Assert.True(m.Success, "No hay lista " & id)
-        Return Opciones(m.Groups(1).Value).Select(Function(o) o.Texto).ToList()
+        Return Opciones(m.Groups(1).Value)
     End Function
 
     ''' <summary>Whether the control is rendered disabled.</summary>
@@ -172,9 +181,7 @@ Public Class Navegador
 
     ''' <summary>Chooses the item whose text is texto, as a user does in the list.</summary>
     Public Sub Elegir(id As String, texto As String)
-        Dim m = Ultimo("<select\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>(.*?)</select>", RegexOptions.Singleline)
-        Assert.True(m.Success, "No hay lista " & id)
-        Dim opcion = Opciones(m.Groups(1).Value).Where(Function(o) o.Texto = texto).ToList()
+        Dim opcion = OpcionesDe(id).Where(Function(o) o.Texto = texto).ToList()
         Assert.True(opcion.Count > 0, "La lista " & id & " no tiene " & texto)
         valores(Nombre(id)) = opcion(0).Valor
     End Sub

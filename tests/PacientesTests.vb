@@ -35,7 +35,7 @@ Public Class PacientesTests
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("DATOS ALMACENADOS EXITOSAMENTE", web.Texto("lblMsg"))
         Assert.Matches("id=""\w+_GrillaPaciente""[\s\S]*12345678-5[\s\S]*xTxtDirec", web.Html)
-        Assert.Equal("Isapre", CStr(Navegador.Consultar("SELECT prevision FROM pacientes WHERE rut = '12345678-5'").Rows(0)(0)))
+        Assert.Equal("Isapre", Navegador.Fila("SELECT prevision FROM pacientes WHERE rut = '12345678-5'")(0))
     End Sub
 
     <Fact>
@@ -68,7 +68,7 @@ Public Class PacientesTests
         web.Escribir("TxtCiudad", "Concepción")
         web.Imagen("ImageButton5")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("lblMsg"))
-        Assert.Equal("Concepción", CStr(Navegador.Consultar("SELECT ciudad FROM pacientes").Rows(0)(0)))
+        Assert.Equal("Concepción", Navegador.Fila("SELECT ciudad FROM pacientes")(0))
         web.Seleccionar("DataPaciente", 0)
         web.Imagen("ImageButton4")
         Assert.Contains("alert(""REGISTRO ELIMINADO EXITOSAMENTE"")", web.Html)
@@ -133,8 +133,8 @@ Public Class PacientesTests
         web.Escribir("TxtFicha", "Control de presión")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Información Ingresada Exitosamente", web.Texto("LblMsg"))
-        Dim fila = Navegador.Consultar("SELECT profesional, rut_paciente, nom_paciente, ficha FROM intervenciones").Rows(0)
-        Assert.Equal({"Rosa  Muñoz", "9876543-3", "Elena", "Control de presión"}, fila.ItemArray.Select(Function(v) CStr(v)))
+        Dim fila = Navegador.Fila("SELECT profesional, rut_paciente, nom_paciente, ficha FROM intervenciones")
+        Assert.Equal({"Rosa  Muñoz", "9876543-3", "Elena", "Control de presión"}, fila)
         web.Imagen("ImgBtnCerrar")
         Assert.Null(web.Texto("TxtFicha"))
     End Sub
@@ -164,8 +164,8 @@ Public Class PacientesTests
         web.Escribir("TxtObs", "Llamar a la familia")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Almacenados Satisfactoriamente", web.Texto("LblMsg"))
-        Dim fila = Navegador.Consultar("SELECT estado, profesional, fecha, paciente, obs FROM observaciones").Rows(0)
-        Assert.Equal({"Sin Leer", "Tomás  Reyes", fecha, "Elena  Vidal", "Llamar a la familia"}, fila.ItemArray.Select(Function(v) CStr(v)))
+        Dim fila = Navegador.Fila("SELECT estado, profesional, fecha, paciente, obs FROM observaciones")
+        Assert.Equal({"Sin Leer", "Tomás  Reyes", fecha, "Elena  Vidal", "Llamar a la familia"}, fila)
         web.Imagen("BtnCerrar")
         Assert.Null(web.Texto("TxtObs"))
 

@@ -24,10 +24,6 @@ Public Class ProfesionalesTests
         web.Elegir("ComboComuna", "Providencia")
     End Sub
 
-    Private Function Fila(sql As String) As String()
-        Return Navegador.Consultar(sql).Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray()
-    End Function
-
     <Fact>
     Public Sub NuevoProfesionalSeGuardaYSeMuestra()
         web.ElegirYEnviar("ComboProfesionales", "Nuevo Profesional")
@@ -36,7 +32,7 @@ Public Class ProfesionalesTests
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Almacenados Satisfactoriamente", web.Texto("LblMsg"))
         Assert.Matches("id=""\w+_GrillaProfesional""[\s\S]*12345678-5[\s\S]*xTxtConsulta", web.Html)
-        Assert.Equal({"xTxtNom", "Santiago", "Providencia"}, Fila("SELECT nombre, ciudad, comuna FROM profesionales"))
+        Assert.Equal({"xTxtNom", "Santiago", "Providencia"}, Navegador.Fila("SELECT nombre, ciudad, comuna FROM profesionales"))
     End Sub
 
     <Fact>
@@ -69,7 +65,7 @@ Public Class ProfesionalesTests
         web.Escribir("TxtComuna", "Viña del Mar")
         web.Imagen("ImageButton6")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("LblMsg"))
-        Assert.Equal({"Viña del Mar"}, Fila("SELECT comuna FROM profesionales WHERE rut = '2-7'"))
+        Assert.Equal({"Viña del Mar"}, Navegador.Fila("SELECT comuna FROM profesionales WHERE rut = '2-7'"))
         web.Imagen("ImageButton4")
         web.Seleccionar("DataProfesional", 0)
         web.Imagen("ImageButton5")
@@ -101,7 +97,7 @@ Public Class ProfesionalesTests
         Dim dia = web.Texto("TxtDia")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Horario Creado Satisfactoriamente", web.Texto("LblMsg"))
-        Dim horario = Fila("SELECT * FROM horario_disponible")
+        Dim horario = Navegador.Fila("SELECT * FROM horario_disponible")
         Assert.Equal({dia, "Tomás  Reyes", "08:30", "09:00", "09:30"}, horario.Take(5))
         Assert.Equal("20:30", horario.Last())
         web.Imagen("ImgBtnGuardar")
@@ -134,8 +130,8 @@ Public Class ProfesionalesTests
         web.Escribir("TxtValor", "20000")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Guardados Satisfactoriamente", web.Texto("LblMsg"))
-        Assert.Equal({"1", "Tomás  Reyes", "9876543-3", "Elena", "09:30"}, Fila("SELECT id_agendamiento, profesional, rut_paciente, nom_paciente, hora FROM agendamiento"))
-        Assert.Equal({"Reservada", "09:00"}, Fila("SELECT nueve_treinta, nueve FROM horario_disponible"))
+        Assert.Equal({"1", "Tomás  Reyes", "9876543-3", "Elena", "09:30"}, Navegador.Fila("SELECT id_agendamiento, profesional, rut_paciente, nom_paciente, hora FROM agendamiento"))
+        Assert.Equal({"Reservada", "09:00"}, Navegador.Fila("SELECT nueve_treinta, nueve FROM horario_disponible"))
         web.Dia("Calendar1", New Date(2026, 12, 16))
         web.Imagen("ImgBtnBuscar")
         Assert.Equal("Reservada", web.Texto("Btn930"))
@@ -220,7 +216,7 @@ Public Class ProfesionalesTests
         web.Escribir("TxtCant", "8")
         web.Boton("BtnModificar")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("LblMsg"))
-        Assert.Equal({"Rosa  Muñoz", "Martes", "Marzo", "8", "Mensual"}, Fila("SELECT * FROM arriendo"))
+        Assert.Equal({"Rosa  Muñoz", "Martes", "Marzo", "8", "Mensual"}, Navegador.Fila("SELECT * FROM arriendo"))
     End Sub
 
     <Fact>

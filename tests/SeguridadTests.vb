@@ -28,8 +28,8 @@ Public Class SeguridadTests
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Almacenados Satisfactoriamente", web.Texto("LblMsg"))
         Assert.Contains("daniel@example.com", web.Html)
-        Dim fila = Navegador.Consultar("SELECT nom_usuario, contraseña, grupo FROM usuarios WHERE rut = '12345678-5'").Rows(0)
-        Assert.Equal({"daniel", "secreta", "Profesional"}, fila.ItemArray.Select(Function(v) CStr(v)))
+        Dim fila = Navegador.Fila("SELECT nom_usuario, contraseña, grupo FROM usuarios WHERE rut = '12345678-5'")
+        Assert.Equal({"daniel", "secreta", "Profesional"}, fila)
     End Sub
 
     <Fact>
@@ -64,7 +64,7 @@ Public Class SeguridadTests
         web.Escribir("TxtNomReal", "Berta Soto Vera")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("LblMsg"))
-        Assert.Equal("Berta Soto Vera", CStr(Navegador.Consultar("SELECT nombre FROM usuarios WHERE rut = '22222222-2'").Rows(0)(0)))
+        Assert.Equal("Berta Soto Vera", Navegador.Fila("SELECT nombre FROM usuarios WHERE rut = '22222222-2'")(0))
         web.Seleccionar("DataUsuarios", 1)
         Assert.Equal("Berta Soto Vera", web.Texto("TxtNomReal"))
         web.Imagen("ImgBtnEliminar")
@@ -98,7 +98,7 @@ Public Class SeguridadTests
         web.Elegir("ComboWeb", "No")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Modificados Exitosamente", web.Texto("LblMsg"))
-        Assert.Equal("No", CStr(Navegador.Consultar("SELECT web FROM privilegios WHERE grupo = 'Secretaria'").Rows(0)(0)))
+        Assert.Equal("No", Navegador.Fila("SELECT web FROM privilegios WHERE grupo = 'Secretaria'")(0))
         web.Imagen("ImgBtnVolver")
         Assert.EndsWith("/PaginaPrincipal.aspx", web.Direccion.AbsolutePath)
         web.Ingresar("secretaria", "clave")
