@@ -7,7 +7,7 @@ CREATE TABLE usuarios (
   nombre VARCHAR(100),
   email VARCHAR(100),
   nom_usuario VARCHAR(50),
-  contraseña VARCHAR(50),
+  contraseña VARCHAR(50) COLLATE utf8mb4_bin,
   asociar_profesional VARCHAR(100),
   grupo VARCHAR(30)
 );

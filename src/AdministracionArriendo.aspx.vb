@@ -134,7 +134,7 @@ Public Class AdministracionArriendo
         ' query filters on it.
         ComboProfesionales.Text = Server.HtmlDecode(GridHoras.SelectedRow.Cells(1).Text)
         Mostrar()
-        MostrarHora(0)
+        MostrarHora(GridHoras.SelectedIndex)
         controles(False, True)
 
     End Sub

@@ -1,4 +1,4 @@
-<%@ Page Title="Comentarios Web" Language="C#" MasterPageFile="~/Site1.Master" AutoEventWireup="false" Inherits="Alrovik.ComentariosWeb" %>
+<%@ Page Title="Comentarios Web" Language="C#" MasterPageFile="~/Site1.Master" AutoEventWireup="false" ValidateRequest="false" Inherits="Alrovik.ComentariosWeb" %>
 <asp:Content ID="Content2" ContentPlaceHolderID="cphContenido" runat="server">
     <asp:Image ID="Image35" runat="server" AlternateText="Comentarios" />
     <asp:Label ID="Label3" runat="server" Text="Comentarios Web"></asp:Label>

@@ -95,7 +95,7 @@ Public Class ComentariosWeb
     Private Sub GridComentarios_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GridComentarios.SelectedIndexChanged
         'Carga y muestra los comentarios a partir de lo seleccionado.
 
-        LblEmail.Text = GridComentarios.SelectedRow.Cells(2).Text.ToString
+        LblEmail.Text = Server.HtmlDecode(GridComentarios.SelectedRow.Cells(2).Text)
         comando.Parameters.Clear()
         comando.Parameters.AddWithValue("@email", LblEmail.Text)
         CONSULTA("SELECT * FROM comentarios_web WHERE email= @email")

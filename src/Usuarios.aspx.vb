@@ -75,6 +75,7 @@ Public Class Usuarios
             ConfigurationManager.AppSettings("TotalRegistros") = datos.Tables(datostabla.TableName).Rows.Count
             DataUsuario.DataSource = datos.Tables(datostabla.TableName)
             DataUsuario.DataBind()
+            DataUsuario.Visible = True
         End If
     End Sub
     Sub Guardar()

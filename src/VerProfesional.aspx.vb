@@ -178,8 +178,8 @@ Public Class VerProfesional
         LblMsg.Visible = True
         LblMsg.Text = "Datos Modificados Satisfactoriamente"
         controles(False, True)
-        Limpiar()
         d()
+        Limpiar()
     End Sub
 
     Protected Sub ImageButton6_Click(sender As Object, e As ImageClickEventArgs) Handles ImageButton6.Click

@@ -65,6 +65,7 @@ Public Class VerUsuario
             ConfigurationManager.AppSettings("TotalRegistros") = datos.Tables(datostabla.TableName).Rows.Count
             DataUsuarios.DataSource = datos.Tables(datostabla.TableName)
             DataUsuarios.DataBind()
+            DataUsuarios.Visible = True
         Else
             LblMsg.Visible = True
             LblMsg.Text = "No existe usuario con ese criterio"

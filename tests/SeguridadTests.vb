@@ -10,7 +10,6 @@ Public Class SeguridadTests
     End Sub
 
     Private Sub LlenarUsuario(rut As String)
-        web.Abrir("Usuarios.aspx")
         web.Escribir("TxtRut", rut)
         web.Escribir("TxtNom", "Daniel Ortiz")
         web.Escribir("TxtEmail", "daniel@example.com")
@@ -34,6 +33,7 @@ Public Class SeguridadTests
 
     <Fact>
     Public Sub NuevoUsuarioRechazaRutMaloRepetidoCampoVacioYClaveDistinta()
+        web.Abrir("Usuarios.aspx")
         LlenarUsuario("12345678-4")
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("INGRESE NUEVAMENTE SU RUT", web.Texto("LblMsg"))
@@ -45,6 +45,9 @@ Public Class SeguridadTests
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Complete los datos requeridos", web.Texto("LblMsg"))
         Assert.Equal(2, Navegador.Consultar("SELECT * FROM usuarios").Rows.Count)
+        LlenarUsuario("12345678-5")
+        web.Imagen("ImgBtnGuardar")
+        Assert.Contains("daniel@example.com", web.Html)
         LlenarUsuario("12345678-5")
         web.Escribir("TxtRepClave", "otra")
         web.Imagen("ImgBtnGuardar")
@@ -80,6 +83,9 @@ Public Class SeguridadTests
         web.Escribir("TxtBuscar", "99")
         web.Imagen("ImageButton18")
         Assert.Equal("No existe usuario con ese criterio", web.Texto("LblMsg"))
+        web.Escribir("TxtBuscar", "11")
+        web.Imagen("ImageButton18")
+        Assert.Contains("11111111-1", web.Html)
         web.Imagen("ImgBtnEliminar")
         Assert.Equal("Seleccione el Usuario que desea Eliminar", web.Texto("LblMsg"))
         web.Imagen("ImgBtnGuardar")

@@ -20,6 +20,8 @@ Public Class SitioTests
     Public Sub ClaveIncorrectaOVaciaDaMensaje()
         web.Ingresar("admin", "otra")
         Assert.Equal("Usuario o Contraseña Incorrectos", web.Texto("LblMsg"))
+        web.Ingresar("admin", "CLÁVE")
+        Assert.Equal("Usuario o Contraseña Incorrectos", web.Texto("LblMsg"))
         web.Ingresar("admin", "")
         Assert.Equal("Ingrese Usuario y Contraseña", web.Texto("LblMsg"))
     End Sub

@@ -16,13 +16,17 @@ Public Class WebTests
         web.ElegirYEnviar("ComboWeb", "Ver Comentarios")
         web.Boton("BtnMostrar")
         Assert.Contains("alert(""No existen Comentarios para mostrar"")", web.Html)
-        Navegador.Ejecutar("INSERT INTO comentarios_web VALUES ('12/2/2026', 'luis@example.com', 'Luis Núñez', 'Muy buena atención <3'), ('12/1/2026', 'ana@example.com', 'Ana', 'Hola')")
+        Navegador.Ejecutar("INSERT INTO comentarios_web VALUES ('12/2/2026', 'luis@example.com', 'Luis Núñez', 'Muy buena atención <3'), ('12/1/2026', 'ana@example.com', 'Ana', 'Hola'), ('12/3/2026', 'maría.o''higgins@example.cl', 'María', 'Excelente <b>atención</b>')")
         web.Boton("BtnMostrar")
         web.Seleccionar("GridComentarios", 1)
         Assert.Equal("luis@example.com", web.Texto("LblEmail"))
         Assert.Equal("Luis Núñez", web.Texto("LblNombre"))
         Assert.Equal("12/2/2026", web.Texto("LblFecha"))
         Assert.Equal("Muy buena atención <3", web.Texto("TxtComentarios"))
+        web.Seleccionar("GridComentarios", 2)
+        Assert.Equal("María", web.Texto("LblNombre"))
+        Assert.Equal("Excelente <b>atención</b>", web.Texto("TxtComentarios"))
+        web.Boton("BtnMostrar")
     End Sub
 
     <Fact>
