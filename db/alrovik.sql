@@ -80,6 +80,7 @@ CREATE TABLE profesionales (
   comuna VARCHAR(60),
   tel_fijo VARCHAR(30),
   tel_movil VARCHAR(30),
+  email VARCHAR(100),
   consulta VARCHAR(100),
   obs TEXT
 );

@@ -152,7 +152,12 @@ Public Class AdministracionArriendo
         comando.Parameters.AddWithValue("@cant_horas", TxtCant.Text)
         comando.Parameters.AddWithValue("@modalidad", ComboModalidad.Text)
         comando.Parameters.AddWithValue("@profesional", ComboProfesionales.Text)
-        CONSULTA("UPDATE arriendo SET dia =@dia, mes=@mes, cant_horas=@cant_horas,modalidad=@modalidad WHERE profesional=@profesional")
+        ' The row selected in the grid, as it was before the edit: only that row is changed.
+        comando.Parameters.AddWithValue("@dia_antes", Server.HtmlDecode(GridHoras.SelectedRow?.Cells(2).Text))
+        comando.Parameters.AddWithValue("@mes_antes", Server.HtmlDecode(GridHoras.SelectedRow?.Cells(3).Text))
+        comando.Parameters.AddWithValue("@cant_horas_antes", GridHoras.SelectedRow?.Cells(4).Text)
+        comando.Parameters.AddWithValue("@modalidad_antes", Server.HtmlDecode(GridHoras.SelectedRow?.Cells(5).Text))
+        CONSULTA("UPDATE arriendo SET dia =@dia, mes=@mes, cant_horas=@cant_horas,modalidad=@modalidad WHERE profesional=@profesional AND dia=@dia_antes AND mes=@mes_antes AND cant_horas=@cant_horas_antes AND modalidad=@modalidad_antes LIMIT 1")
         LblMsg.Visible = True
         LblMsg.Text = "Datos Modificados Satisfactoriamente"
         Mostrar()

@@ -54,9 +54,10 @@ Public Class CalendarioActividades
         comando.Parameters.AddWithValue("@anio", TxtAño.Text)
         comando.Parameters.AddWithValue("@detalle", TxtDetalle.Text)
         comando.Parameters.AddWithValue("@titulo1", TxtTitulo1.Text)
-        comando.Parameters.AddWithValue("@archivo1", FileUpload1.FileName)
+        ' A file sent with Subir on an earlier postback is no longer in the upload box.
+        comando.Parameters.AddWithValue("@archivo1", If(FileUpload1.HasFile, FileUpload1.FileName, ViewState("archivo1") & ""))
         comando.Parameters.AddWithValue("@titulo2", TxtTitulo2.Text)
-        comando.Parameters.AddWithValue("@archivo2", FileUpload2.FileName)
+        comando.Parameters.AddWithValue("@archivo2", If(FileUpload2.HasFile, FileUpload2.FileName, ViewState("archivo2") & ""))
         CONSULTA("INSERT INTO calendario_actividades(mes, año, detalle, titulo_archivo1, archivo1, titulo_archivo2, archivo2)" &
     "VALUES(@mes, @anio, @detalle, " &
                  "@titulo1, @archivo1, @titulo2, @archivo2)")
@@ -77,8 +78,8 @@ Public Class CalendarioActividades
 
         Dim result As Boolean
 
-        ' The match is case-sensitive, so ".JPG" or ".PDF" returns False.
-        Select Case Extension
+        ' The match ignores case, so ".JPG" and ".PDF" pass too.
+        Select Case Extension.ToLower()
 
             Case ".jpg", ".jpeg", ".png", ".gif", ".bmp", ".pdf"
 
@@ -125,6 +126,7 @@ Public Class CalendarioActividades
             ' A file is saved only when both its extension and its resolved path pass.
             If ValidaExtension(extension) AndAlso ruta IsNot Nothing Then
                 FileUpload1.SaveAs(ruta)
+                ViewState("archivo1") = sfile
                 LblMsg.Text = "Archivo Cargado Correctamente"
             Else
                 LblMsg.Visible = True
@@ -146,6 +148,7 @@ Public Class CalendarioActividades
 
             If ValidaExtension(extension) AndAlso ruta IsNot Nothing Then
                 FileUpload2.SaveAs(ruta)
+                ViewState("archivo2") = sfile
                 LblMsg.Text = "Archivo Cargado Correctamente"
             Else
                 LblMsg.Visible = True

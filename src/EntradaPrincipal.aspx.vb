@@ -168,7 +168,7 @@ Public Class EntradaPrincipal
         End If
     End Sub
     Protected Sub ImgBtnGuardar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
-        If TxtRut.Text <> "" And TxtNom.Text <> "" And TxtApellido.Text <> "" And TxtNac.Text <> "" And ComboPrevision.Text <> "" And TxtMovil.Text <> "" And TxtFijo.Text <> "" And TxtContacto.Text <> "" And TxtEmail.Text <> "" And TxtDirec.Text <> "" And TxtComuna.Text <> "" And TxtCiudad.Text <> "" And TxtObs.Text <> "" Then
+        If TxtRut.Text <> "" And TxtNom.Text <> "" And TxtApellido.Text <> "" And TxtNac.Text <> "" And ComboPrevision.Text <> "Seleccione" And TxtMovil.Text <> "" And TxtFijo.Text <> "" And TxtContacto.Text <> "" And TxtEmail.Text <> "" And TxtDirec.Text <> "" And TxtComuna.Text <> "" And TxtCiudad.Text <> "" And TxtObs.Text <> "" Then
 
             VerRut()
 

@@ -65,8 +65,8 @@ Public Class FichaPaciente
         TxtNom.Text = datos.Tables(datostabla.TableName).Rows(i).Item("nombre")
         TxtPaciente.Text = datos.Tables(datostabla.TableName).Rows(i).Item("nombre")
         TxtApellidos.Text = datos.Tables(datostabla.TableName).Rows(i).Item("apellido")
-        TxtDireccion.Text = datos.Tables(datostabla.TableName).Rows(i).Item("direccion")
-        TxtMovil.Text = datos.Tables(datostabla.TableName).Rows(i).Item("movil")
+        TxtDireccion.Text = datos.Tables(datostabla.TableName).Rows(i).Item("direccion").ToString
+        TxtMovil.Text = datos.Tables(datostabla.TableName).Rows(i).Item("movil").ToString
         TxtPrevision.Text = datos.Tables(datostabla.TableName).Rows(i).Item("prevision")
         TxtNacimiento.Text = datos.Tables(datostabla.TableName).Rows(i).Item("f_nacim")
 
@@ -104,6 +104,7 @@ Public Class FichaPaciente
             Guardar()
             LblMsg.Visible = True
         Else
+            LblMsg.Visible = True
             LblMsg.Text = "Debe Ingresar la Intervención"
         End If
     End Sub

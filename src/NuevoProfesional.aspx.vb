@@ -203,9 +203,10 @@ ret:
         comando.Parameters.AddWithValue("@comuna", ComboComuna.Text)
         comando.Parameters.AddWithValue("@tel_fijo", TxtFijo.Text)
         comando.Parameters.AddWithValue("@tel_movil", TxtMovil.Text)
+        comando.Parameters.AddWithValue("@email", TxtEmail.Text)
         comando.Parameters.AddWithValue("@consulta", TxtConsulta.Text)
         comando.Parameters.AddWithValue("@obs", TxtObs.Text)
-        CONSULTA("INSERT INTO profesionales(rut,nombre, apellido,direccion,ciudad,comuna,tel_fijo,tel_movil,consulta,obs)VALUES(@rut, @nombre, @apellido, @direccion, @ciudad, @comuna, @tel_fijo, @tel_movil,@consulta,@obs)")
+        CONSULTA("INSERT INTO profesionales(rut,nombre, apellido,direccion,ciudad,comuna,tel_fijo,tel_movil,email,consulta,obs)VALUES(@rut, @nombre, @apellido, @direccion, @ciudad, @comuna, @tel_fijo, @tel_movil, @email,@consulta,@obs)")
         LblMsg.Visible = True
         LblMsg.Text = "Datos Almacenados Satisfactoriamente"
         ' This must run before Limpiar, because it reads TxtRut.Text.

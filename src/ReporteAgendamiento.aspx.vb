@@ -65,8 +65,9 @@ Public Class ReporteAgendamiento
         comando.Parameters.AddWithValue("@desde", TxtDesde.Text)
         comando.Parameters.AddWithValue("@hasta", TxtHasta.Text)
         ' The column name is taken from the list text with backticks doubled, so it stays one
-        ' quoted identifier; BETWEEN includes both end dates.
-        CONSULTA("SELECT id_agendamiento,profesional,nom_paciente,apellidos,dia,hora,valor FROM agendamiento WHERE `" & ComboProfesional.Text.Replace("`", "``") & "` LIKE @buscar and dia BETWEEN @desde AND @hasta")
+        ' quoted identifier; BETWEEN includes both end dates. The dates are text in the month-first
+        ' form that the calendars give here, and are compared as dates, not as text.
+        CONSULTA("SELECT id_agendamiento,profesional,nom_paciente,apellidos,dia,hora,valor FROM agendamiento WHERE `" & ComboProfesional.Text.Replace("`", "``") & "` LIKE @buscar and STR_TO_DATE(dia, '%m/%d/%Y') BETWEEN STR_TO_DATE(@desde, '%m/%d/%Y') AND STR_TO_DATE(@hasta, '%m/%d/%Y')")
 
         If datos.Tables(datostabla.TableName).Rows.Count > 0 Then
             GridReporteAgendamiento.Visible = True

@@ -74,7 +74,7 @@ Public Class ReporteArriendoHoras
             sumaventa = sumaventa + e.Row.Cells(4).Text
 
         ElseIf e.Row.RowType = DataControlRowType.Footer Then
-            e.Row.Cells(4).Text = "total"
+            e.Row.Cells(3).Text = "total"
             e.Row.Cells(4).Text = sumaventa.ToString
 
 

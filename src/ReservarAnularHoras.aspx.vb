@@ -120,6 +120,10 @@ Public Class ReservarAnularHoras
             CONSULTA("SELECT * FROM horario_disponible where fecha_disponible =@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)
             If datos.Tables(datostabla.TableName).Rows.Count > 0 Then
 
+                ' A button disabled by an earlier click or booking is enabled again for this day.
+                For Each boton As Button In {Btn830, Btn9, Btn930, Btn10, Btn1030, Btn11, Btn1130, Btn12, Btn1230, Btn13, Btn1330, Btn14, Btn1430, Btn15, Btn1530, Btn16, Btn1630, Btn17, Btn1730, Btn18, Btn1830, Btn19, Btn1930, Btn20, Btn2030}
+                    boton.Enabled = True
+                Next
                 Btn830.Text = datos.Tables(datostabla.TableName).Rows(0).Item("ocho_treinta")
                 Btn9.Text = datos.Tables(datostabla.TableName).Rows(0).Item("nueve")
                 Btn930.Text = datos.Tables(datostabla.TableName).Rows(0).Item("nueve_treinta")
@@ -455,7 +459,7 @@ Public Class ReservarAnularHoras
         TxtRut.Text = datos.Tables(datostabla.TableName).Rows(i).Item("rut")
         TxtNombre.Text = datos.Tables(datostabla.TableName).Rows(i).Item("nombre")
         TxtApellido.Text = datos.Tables(datostabla.TableName).Rows(i).Item("apellido")
-        TxtTelef.Text = datos.Tables(datostabla.TableName).Rows(i).Item("movil")
+        TxtTelef.Text = datos.Tables(datostabla.TableName).Rows(i).Item("movil").ToString
         TxtPrevision.Text = datos.Tables(datostabla.TableName).Rows(i).Item("prevision")
     End Sub
     Public Sub BuscarPaciente()

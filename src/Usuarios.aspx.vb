@@ -187,6 +187,8 @@ Public Class Usuarios
     End Function
     Protected Sub ImageButton4_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
 
+        ' CompareValidator1's message shows when the passwords differ, and nothing is saved.
+        If Not IsValid Then Exit Sub
         If TxtRut.Text <> "" And TxtNom.Text <> "" And TxtEmail.Text <> "" And TxtUsuario.Text <> "" And
         TxtClave.Text <> "" And TxtRepClave.Text <> "" And ComboGrupo.Text <> "" Then
 

@@ -151,10 +151,11 @@ Public Class VerProfesional
         End If
     End Sub
     ''' <summary>
-    ''' b is True to lock the fields read-only and False to allow editing.
+    ''' b is True to lock the fields read-only and False to allow editing. The rut, which the
+    ''' update looks the row up by, stays locked.
     ''' </summary>
     Sub controles(a As Boolean, b As Boolean)
-        TxtRut.ReadOnly = b
+        TxtRut.ReadOnly = True
         TxtNom.ReadOnly = b
         TxtApellido.ReadOnly = b
         TxtCiudad.ReadOnly = b

@@ -106,6 +106,7 @@ Public Class WebForm1
     Protected Sub ImgBtnBuscar_Click(ByVal sender As Object, ByVal e As ImageClickEventArgs) Handles ImgBtnBuscar.Click
         ' With an empty term, the pattern would be "%" alone and every row would match.
         If TxtBuscar.Text <> "" Then
+            lblMsg.Text = ""
             VerPaciente()
         Else
             lblMsg.Visible = True
@@ -156,11 +157,12 @@ Public Class WebForm1
         End If
     End Sub
     ''' <summary>
-    ''' b = True locks the detail fields, and False unlocks them for editing.
+    ''' b = True locks the detail fields, and False unlocks them for editing. The rut, which the
+    ''' update looks the row up by, stays locked.
     ''' </summary>
     Public Sub controles(a As Boolean, b As Boolean)
 
-        TxtRut.ReadOnly = b
+        TxtRut.ReadOnly = True
         TxtNom.ReadOnly = b
         TxtApellido.ReadOnly = b
         TxtCiudad.ReadOnly = b
@@ -178,7 +180,7 @@ Public Class WebForm1
         comando.Parameters.AddWithValue("@apellido", TxtApellido.Text)
         comando.Parameters.AddWithValue("@ciudad", TxtCiudad.Text)
         comando.Parameters.AddWithValue("@comuna", TxtComuna.Text)
-        ' rut is the row key. If it was edited, the update targets the row with the new rut.
+        ' rut is the row key; controles keeps its box read-only, so it stays the selected patient's.
         comando.Parameters.AddWithValue("@rut", TxtRut.Text)
         CONSULTA("UPDATE pacientes SET " &
         "nombre =@nombre, " &

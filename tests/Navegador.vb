@@ -6,7 +6,7 @@ Imports System.Text.RegularExpressions
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
-' Module1's fields are shared by every request, so the tests run one at a time.
+' The tests empty and reload one database, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -32,7 +32,7 @@ Public Class ProfesionalesTests
         web.Imagen("ImgBtnGuardar")
         Assert.Equal("Datos Almacenados Satisfactoriamente", web.Texto("LblMsg"))
         Assert.Matches("id=""\w+_GrillaProfesional""[\s\S]*12345678-5[\s\S]*xTxtConsulta", web.Html)
-        Assert.Equal({"xTxtNom", "Santiago", "Providencia"}, Navegador.Fila("SELECT nombre, ciudad, comuna FROM profesionales"))
+        Assert.Equal({"xTxtNom", "Santiago", "Providencia", "xTxtEmail"}, Navegador.Fila("SELECT nombre, ciudad, comuna, email FROM profesionales"))
     End Sub
 
     <Fact>
@@ -62,6 +62,7 @@ Public Class ProfesionalesTests
         Assert.Equal("2-7", web.Texto("TxtRut"))
         Assert.Equal("Tomás", web.Texto("TxtNom"))
         web.Boton("Button1")
+        Assert.Matches("<input(?=[^>]*id=""\w+_TxtRut"")[^>]*readonly", web.Html)
         web.Escribir("TxtComuna", "Viña del Mar")
         web.Imagen("ImageButton6")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("LblMsg"))
@@ -114,6 +115,8 @@ Public Class ProfesionalesTests
         web.Elegir("ComboProfesional", "Tomás  Reyes")
         web.Dia("Calendar1", New Date(2026, 12, 16))
         web.Imagen("ImgBtnGuardar")
+        web.Dia("Calendar1", New Date(2026, 12, 17))
+        web.Imagen("ImgBtnGuardar")
 
         web.ElegirYEnviar("ComboHoras", "Reservar Horas")
         web.Elegir("ComboProfesional", "Tomás  Reyes")
@@ -133,6 +136,10 @@ Public Class ProfesionalesTests
         Assert.Equal("Datos Guardados Satisfactoriamente", web.Texto("LblMsg"))
         Assert.Equal({"1", "Tomás  Reyes", "9876543-3", "Elena", "09:30"}, Navegador.Fila("SELECT id_agendamiento, profesional, rut_paciente, nom_paciente, hora FROM agendamiento"))
         Assert.Equal({"Reservada", "09:00"}, Navegador.Fila("SELECT nueve_treinta, nueve FROM horario_disponible"))
+        web.Dia("Calendar1", New Date(2026, 12, 17))
+        web.Imagen("ImgBtnBuscar")
+        Assert.Equal("09:30", web.Texto("Btn930"))
+        Assert.False(web.Deshabilitado("Btn930"))
         web.Dia("Calendar1", New Date(2026, 12, 16))
         web.Imagen("ImgBtnBuscar")
         Assert.Equal("Reservada", web.Texto("Btn930"))
@@ -173,13 +180,14 @@ Public Class ProfesionalesTests
         Dim dentro = web.Texto("TxtDesde")
         web.Dia("DateDesde", New Date(2026, 12, 10))
         web.Dia("Datehasta", New Date(2026, 12, 20))
-        Navegador.Ejecutar("INSERT INTO agendamiento (id_agendamiento, profesional, nom_paciente, dia, hora) VALUES (1, 'Rosa  Muñoz', 'Elena', @p0, '09:00'), (2, 'Rosa  Muñoz', 'Eduardo', '1/5/2026', '10:00'), (3, 'Rosa  Muñoz', 'Pablo', @p0, '11:00')", dentro)
+        Navegador.Ejecutar("INSERT INTO agendamiento (id_agendamiento, profesional, nom_paciente, dia, hora) VALUES (1, 'Rosa  Muñoz', 'Elena', @p0, '09:00'), (2, 'Rosa  Muñoz', 'Eduardo', '1/5/2026', '10:00'), (3, 'Rosa  Muñoz', 'Pablo', @p0, '11:00'), (4, 'Rosa  Muñoz', 'Ernesto', @p1, '12:00')", dentro, dentro.Replace("2026", "2025"))
         web.Elegir("ComboProfesional", "nom_paciente")
         web.Escribir("TxtBuscar", "E")
         web.Imagen("ImgBtnBuscar")
         Assert.Contains("Elena", web.Html)
         Assert.DoesNotContain("Eduardo", web.Html)
         Assert.DoesNotContain("Pablo", web.Html)
+        Assert.DoesNotContain("Ernesto", web.Html)
         web.Escribir("TxtBuscar", "Z")
         web.Imagen("ImgBtnBuscar")
         Assert.Equal("No Existe Reporte con ese Criterio", web.Texto("LblMsg"))
@@ -218,7 +226,8 @@ Public Class ProfesionalesTests
         web.Escribir("TxtCant", "8")
         web.Boton("BtnModificar")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("LblMsg"))
-        Assert.Equal({"Rosa  Muñoz", "Martes", "Marzo", "8", "Mensual"}, Navegador.Fila("SELECT * FROM arriendo"))
+        Assert.Equal({"Rosa  Muñoz", "Martes", "Marzo", "8", "Mensual"}, Navegador.Fila("SELECT * FROM arriendo WHERE dia = 'Martes'"))
+        Assert.Equal({"Rosa  Muñoz", "Lunes", "Enero", "2", "Por Hora"}, Navegador.Fila("SELECT * FROM arriendo WHERE dia = 'Lunes'"))
     End Sub
 
     <Fact>
@@ -228,7 +237,7 @@ Public Class ProfesionalesTests
         web.ElegirYEnviar("ComboAdministracion", "Reportes")
         web.Elegir("ComboProfesionales", "Rosa  Muñoz")
         web.ElegirYEnviar("ComboMes", "Marzo")
-        Assert.Matches("<tr[^>]*>\s*<td>&nbsp;</td><td>&nbsp;</td><td>&nbsp;</td><td>&nbsp;</td><td>7</td>", web.Html)
+        Assert.Matches("<tr[^>]*>\s*<td>&nbsp;</td><td>&nbsp;</td><td>&nbsp;</td><td>total</td><td>7</td>", web.Html)
         web.ElegirYEnviar("ComboMes", "Mayo")
         Assert.Equal("No existe reporte con ese criterio", web.Texto("LblMsg"))
     End Sub

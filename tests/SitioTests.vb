@@ -14,6 +14,10 @@ Public Class SitioTests
         Assert.EndsWith("/PaginaPrincipal.aspx", web.Direccion.AbsolutePath)
         Assert.Equal("admin", web.Texto("LblRutUsuario"))
         Assert.Equal("Admin", web.Texto("Label3"))
+        Dim otro As New Navegador()
+        otro.Ingresar("secretaria", "clave")
+        web.Abrir("PaginaPrincipal.aspx")
+        Assert.Equal("admin", web.Texto("LblRutUsuario"))
     End Sub
 
     <Fact>

@@ -81,5 +81,9 @@ Public Class WebTests
         Dim subido = Path.Combine(carpeta, nombre & ".png")
         Assert.Equal({CByte(1), CByte(2), CByte(3)}, File.ReadAllBytes(subido))
         File.Delete(subido)
+        web.Elegir("TxtAño", "2027")
+        web.Escribir("TxtDetalle", "Taller")
+        web.Imagen("ImgBtnGuardar")
+        Assert.Equal({nombre & ".png", ""}, Navegador.Fila("SELECT archivo1, archivo2 FROM calendario_actividades"))
     End Sub
 End Class
