@@ -35,9 +35,10 @@ GRANT ALL ON alrovik_sistema2.* TO 'alrovik'@'localhost';
 GRANT ALL ON alrovik_sistema2.* TO 'alrovik'@'127.0.0.1';
 SQL
     mysql -uroot alrovik_sistema2 < db/alrovik.sql
+else
+    # A database made before profesionales had its email column gets it.
+    mysql -uroot alrovik_sistema2 -e "ALTER TABLE profesionales ADD COLUMN IF NOT EXISTS email VARCHAR(100) AFTER tel_movil"
 fi
-# A database made before profesionales had its email column gets it.
-mysql -uroot alrovik_sistema2 -e "ALTER TABLE profesionales ADD COLUMN IF NOT EXISTS email VARCHAR(100) AFTER tel_movil"
 
 dotnet build src/Alrovik.vbproj -nologo -v q
 

@@ -171,8 +171,17 @@ Public Class Navegador
 
     ''' <summary>Whether the control is rendered disabled.</summary>
     Public Function Deshabilitado(id As String) As Boolean
+        Return TieneAtributo(id, "disabled")
+    End Function
+
+    ''' <summary>Whether the box is rendered read-only, so that a user can't type in it.</summary>
+    Public Function SoloLectura(id As String) As Boolean
+        Return TieneAtributo(id, "readonly")
+    End Function
+
+    Private Function TieneAtributo(id As String, atributo As String) As Boolean
         Dim m = Ultimo("<\w+\b[^>]*\bid=""(?:\w+_)*" & Regex.Escape(id) & """[^>]*>")
-        Return m.Success AndAlso Regex.IsMatch(m.Value, "\bdisabled\b")
+        Return m.Success AndAlso Regex.IsMatch(m.Value, "\b" & atributo & "\b")
     End Function
 
     Public Sub Escribir(id As String, texto As String)

@@ -65,7 +65,7 @@ Public Class PacientesTests
         Assert.Equal("9876543-3", web.Texto("TxtRut"))
         Assert.Equal("Vidal", web.Texto("TxtApellido"))
         web.Boton("Button1")
-        Assert.Matches("<input(?=[^>]*id=""\w+_TxtRut"")[^>]*readonly", web.Html)
+        Assert.True(web.SoloLectura("TxtRut"))
         web.Escribir("TxtCiudad", "Concepción")
         web.Imagen("ImageButton5")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("lblMsg"))

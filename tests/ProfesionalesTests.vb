@@ -62,7 +62,7 @@ Public Class ProfesionalesTests
         Assert.Equal("2-7", web.Texto("TxtRut"))
         Assert.Equal("Tomás", web.Texto("TxtNom"))
         web.Boton("Button1")
-        Assert.Matches("<input(?=[^>]*id=""\w+_TxtRut"")[^>]*readonly", web.Html)
+        Assert.True(web.SoloLectura("TxtRut"))
         web.Escribir("TxtComuna", "Viña del Mar")
         web.Imagen("ImageButton6")
         Assert.Equal("Datos Modificados Satisfactoriamente", web.Texto("LblMsg"))
