@@ -119,7 +119,7 @@ Public Class AdministracionArriendo
         Limpiar()
     End Sub
 
-    Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnGuardar.Click
+    Protected Sub BtnGuardar_Click(sender As Object, e As EventArgs) Handles BtnGuardar.Click
         'Confirmo q todos lo campos esten llenos, sino debe asignar un valor para guardar
         If ComboDia.Text <> "Seleccione" And ComboMes.Text <> "Seleccione" And TxtCant.Text <> "" And ComboModalidad.Text <> "Seleccione" Then
             Guardar()
@@ -139,7 +139,7 @@ Public Class AdministracionArriendo
 
     End Sub
 
-    Protected Sub BtnGuardar0_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
+    Protected Sub BtnEditar_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
         controles(True, False)
         varseleccion = 2
     End Sub

@@ -33,7 +33,7 @@ Public Class CalendarioActividades
         nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
-    Protected Sub ImageButton4_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnBuscar.Click
+    Protected Sub ImgBtnBuscar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnBuscar.Click
 
         If ComboMes.Text <> "" And ComboAño.Text <> "" Then
             Mes = ComboMes.Text

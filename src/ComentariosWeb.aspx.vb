@@ -67,7 +67,7 @@ Public Class ComentariosWeb
         nuevaconexion.ConnectionString = ConfigurationManager.ConnectionStrings("conexion").ConnectionString
     End Sub
 
-    Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnMostrar.Click
+    Protected Sub BtnMostrar_Click(sender As Object, e As EventArgs) Handles BtnMostrar.Click
         'Esta sección se utiliza cargar y mostrar todos los comentarios en una grilla.
 
         CONSULTA("SELECT fecha, email FROM comentarios_web ORDER BY fecha ASC")

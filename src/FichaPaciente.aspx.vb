@@ -109,7 +109,7 @@ Public Class FichaPaciente
         End If
     End Sub
 
-    Protected Sub ImageButton18_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnCerrar.Click
+    Protected Sub ImgBtnCerrar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnCerrar.Click
 
         LblFecha.Visible = False
         TxtFecha.Visible = False

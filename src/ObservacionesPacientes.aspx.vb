@@ -118,7 +118,7 @@ Public Class ObservacionesPacientes
         LblMsg.Visible = True
         LblMsg.Text = "Datos Almacenados Satisfactoriamente"
     End Sub
-    Protected Sub ImageButton18_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
+    Protected Sub ImgBtnGuardar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
         ' Estado is not required. A combo's Text is empty only when its list has no items.
         If TxtFecha.Text <> "" And ComboProfesional.Text <> "" And ComboPaciente.Text <> "" And TxtObs.Text <> "" Then
 

@@ -68,7 +68,7 @@ Public Class PacienteAntiguo
         LblMsg.Visible = True
         LblMsg.Text = "Registro Eliminado Exitosamente"
     End Sub
-    Protected Sub ImageButton18_Click(sender As Object, e As ImageClickEventArgs) Handles BtnEliminar.Click
+    Protected Sub BtnEliminar_Click(sender As Object, e As ImageClickEventArgs) Handles BtnEliminar.Click
         If TxtNom.Text <> "" Then
             Call EliminarRegistro()
         Else

@@ -135,7 +135,7 @@ Public Class PermisosGrupo
         End If
     End Sub
 
-    Protected Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnMostrar.Click
+    Protected Sub BtnMostrar_Click(sender As Object, e As EventArgs) Handles BtnMostrar.Click
         CONSULTA("SELECT * FROM privilegios")
 
         If datos.Tables(datostabla.TableName).Rows.Count > 0 Then
@@ -157,7 +157,7 @@ Public Class PermisosGrupo
         End If
     End Sub
 
-    Protected Sub Button3_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
+    Protected Sub BtnEditar_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
         If TxtGrupo.Text <> "" Then
             Controles(True, False)
         Else

@@ -82,7 +82,7 @@ Public Class ReporteAgendamiento
         End If
     End Sub
 
-    Protected Sub ImageButton4_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles ImgBtnBuscar.Click
+    Protected Sub ImgBtnBuscar_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles ImgBtnBuscar.Click
 
         ' Both the field and the search text must be filled; the dates are not checked here.
         If ComboProfesional.Text <> "" And TxtBuscar.Text <> "" Then 'pregunto si algún campo está vacío

@@ -43,7 +43,7 @@ Public Class ReporteArriendoHoras
         Next
 
     End Sub
-    Protected Sub DropDownList8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboMes.SelectedIndexChanged
+    Protected Sub ComboMes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboMes.SelectedIndexChanged
         Buscar()
     End Sub
     Sub Buscar()

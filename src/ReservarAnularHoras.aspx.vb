@@ -423,7 +423,7 @@ Public Class ReservarAnularHoras
         End If
     End Sub
 
-    Protected Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnNuevo.Click
+    Protected Sub BtnNuevo_Click(sender As Object, e As EventArgs) Handles BtnNuevo.Click
         CrearCodigo()
     End Sub
     ''' <summary>
@@ -440,7 +440,7 @@ Public Class ReservarAnularHoras
         End If
     End Sub
 
-    Protected Sub ImageButton5_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
+    Protected Sub ImgBtnGuardar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
         ' TxtRut and TxtTelef are not required here. TxtId is normally filled by the 'Nuevo'
         ' button, and TxtHora by a slot button.
         If TxtId.Text <> "" And TxtPaciente.Text <> "" And TxtNombre.Text <> "" And TxtApellido.Text <> "" And TxtPrevision.Text <> "" And TxtDia.Text <> "" And TxtHora.Text <> "" And TxtValor.Text <> "" Then

@@ -96,7 +96,7 @@ Public Class Site1
 
     End Sub
 
-    Protected Sub DropDownList1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboPacientes.SelectedIndexChanged
+    Protected Sub ComboPacientes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboPacientes.SelectedIndexChanged
 
         If (ComboPacientes.Text = "Nuevo Paciente") Then
             Response.Redirect("EntradaPrincipal.aspx")
@@ -111,7 +111,7 @@ Public Class Site1
 
     End Sub
 
-    Protected Sub DropDownList2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboProfesionales.SelectedIndexChanged
+    Protected Sub ComboProfesionales_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboProfesionales.SelectedIndexChanged
 
         If (ComboProfesionales.Text = "Nuevo Profesional") Then
             Response.Redirect("NuevoProfesional.aspx")
@@ -122,7 +122,7 @@ Public Class Site1
         End If
 
     End Sub
-    Protected Sub DropDownList6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboSeguridad.SelectedIndexChanged
+    Protected Sub ComboSeguridad_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboSeguridad.SelectedIndexChanged
         If (ComboSeguridad.Text = "Nuevo Usuario") Then
             Response.Redirect("Usuarios.aspx")
         ElseIf (ComboSeguridad.Text = "Ver Usuario") Then
@@ -139,7 +139,7 @@ Public Class Site1
         End If
     End Sub
 
-    Protected Sub DropDownList4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboWeb.SelectedIndexChanged
+    Protected Sub ComboWeb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboWeb.SelectedIndexChanged
         If (ComboWeb.Text = "Ver Comentarios") Then
             Response.Redirect("ComentariosWeb.aspx")
         ElseIf (ComboWeb.Text = "Calendario Actividades") Then
@@ -148,7 +148,7 @@ Public Class Site1
 
     End Sub
 
-    Protected Sub DropDownList5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboObs.SelectedIndexChanged
+    Protected Sub ComboObs_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboObs.SelectedIndexChanged
         If (ComboObs.Text = "Observaciones Pacientes") Then
             Response.Redirect("ObservacionesPacientes.aspx")
 
@@ -160,7 +160,7 @@ Public Class Site1
 
     End Sub
 
-    Protected Sub DropDownList3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboHoras.SelectedIndexChanged
+    Protected Sub ComboHoras_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboHoras.SelectedIndexChanged
 
         If (ComboHoras.Text = "Reservar Horas") Then
             Response.Redirect("ReservarAnularHoras.aspx")
@@ -173,7 +173,7 @@ Public Class Site1
 
     End Sub
 
-    Protected Sub ImageButton4_Click(sender As Object, e As ImageClickEventArgs) Handles ImgPacienteAntiguo.Click
+    Protected Sub ImgPacienteAntiguo_Click(sender As Object, e As ImageClickEventArgs) Handles ImgPacienteAntiguo.Click
         Response.Redirect("PacienteAntiguo.aspx")
     End Sub
 
@@ -199,7 +199,7 @@ Public Class Site1
         Response.Redirect("AdministracionArriendo.aspx")
     End Sub
 
-    Protected Sub ImageButton4_Click1(sender As Object, e As ImageClickEventArgs) Handles ImgNuevoProfesional.Click
+    Protected Sub ImgNuevoProfesional_Click(sender As Object, e As ImageClickEventArgs) Handles ImgNuevoProfesional.Click
         Response.Redirect("NuevoProfesional.aspx")
     End Sub
 

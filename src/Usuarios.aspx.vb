@@ -185,7 +185,7 @@ Public Class Usuarios
 
 
     End Function
-    Protected Sub ImageButton4_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
+    Protected Sub ImgBtnGuardar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
 
         ' CompareValidator1's message shows when the passwords differ, and nothing is saved.
         If Not IsValid Then Exit Sub

@@ -71,7 +71,7 @@ Public Class VerBitacora
         End If
     End Sub
 
-    Protected Sub ImageButton4_Click(sender As Object, e As Web.UI.ImageClickEventArgs) Handles ImgBtnBuscar.Click
+    Protected Sub ImgBtnBuscar_Click(sender As Object, e As Web.UI.ImageClickEventArgs) Handles ImgBtnBuscar.Click
         If TxtAccion.Text <> "" And TxtFecha.Text <> "" Then
             Buscar()
         Else

@@ -109,11 +109,11 @@ Public Class VerUsuario
         ComboGrupo.Enabled = a
     End Sub
 
-    Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
+    Protected Sub BtnEditar_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
         controles(True, False)
     End Sub
 
-    Protected Sub ImageButton19_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
+    Protected Sub ImgBtnGuardar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnGuardar.Click
         '1. chequear si esta lleno
         If TxtBuscar.Text <> "" And TxtNomReal.Text <> "" And
             TxtUsuario.Text <> "" Then
@@ -159,7 +159,7 @@ Public Class VerUsuario
 
         End If
     End Sub
-    Protected Sub ImageButton18_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnEliminar.Click
+    Protected Sub ImgBtnEliminar_Click(sender As Object, e As ImageClickEventArgs) Handles ImgBtnEliminar.Click
         If TxtBuscar.Text <> "" And TxtNomReal.Text <> "" And
             TxtUsuario.Text <> "" Then
             EliminarRegistro()
@@ -170,7 +170,7 @@ Public Class VerUsuario
     End Sub
 #End Region
 
-    Protected Sub ImageButton18_Click1(sender As Object, e As ImageClickEventArgs) Handles ImageButton18.Click
+    Protected Sub ImageButton18_Click(sender As Object, e As ImageClickEventArgs) Handles ImageButton18.Click
         If ComboBuscar.Text <> "" And TxtBuscar.Text <> "" Then
             Buscar()
         Else
