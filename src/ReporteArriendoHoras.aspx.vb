@@ -3,7 +3,7 @@ Imports System.Configuration.ConfigurationManager
 Imports System.Web.UI.WebControls
 Public Class ReporteArriendoHoras
     Inherits System.Web.UI.Page
-    Dim sumaventa As Double = 0
+    Dim sumahoras As Double = 0
     ''' <summary>
     ''' Clears the old rows and columns first so a new query's columns do not merge into the
     ''' previous ones. Fill opens and closes the connection itself.
@@ -69,13 +69,13 @@ Public Class ReporteArriendoHoras
     Private Sub GridHoras_RowDataBound(sender As Object, e As GridViewRowEventArgs) Handles GridHoras.RowDataBound
 
         If e.Row.RowType = DataControlRowType.DataRow Then
-            ' Rows are summed only during this request's bind, since sumaventa restarts at 0 with
+            ' Rows are summed only during this request's bind, since sumahoras restarts at 0 with
             ' each new page object. The cell text is converted to Double implicitly.
-            sumaventa = sumaventa + e.Row.Cells(4).Text
+            sumahoras = sumahoras + e.Row.Cells(4).Text
 
         ElseIf e.Row.RowType = DataControlRowType.Footer Then
             e.Row.Cells(3).Text = "total"
-            e.Row.Cells(4).Text = sumaventa.ToString
+            e.Row.Cells(4).Text = sumahoras.ToString
 
 
 

@@ -42,7 +42,7 @@ Public Class ReservarAnularHoras
     ''' that button disables it, so the grid has to be loaded again through ImgBtnBuscar. TxtId and
     ''' the professional are kept.
     ''' </summary>
-    Public Sub Limpiar3()
+    Public Sub Limpiar()
         TxtRut.Text = ""
         TxtPaciente.Text = ""
         TxtNombre.Text = ""
@@ -170,7 +170,7 @@ Public Class ReservarAnularHoras
 
     ''' <summary>
     ''' The order matters here. CONDICIONAL reads TxtHora, TxtDia and ComboProfesional to mark the
-    ''' slot, so it must run after the INSERT and before Limpiar3 clears those boxes. TxtId is not
+    ''' slot, so it must run after the INSERT and before Limpiar clears those boxes. TxtId is not
     ''' cleared, so the next booking needs 'Nuevo' pressed again or ValidarIdIngreso rejects it.
     ''' </summary>
     Public Sub GUARDAR()
@@ -179,7 +179,7 @@ Public Class ReservarAnularHoras
         CONDICIONAL()
         LblMsg.Visible = True
         LblMsg.Text = "Datos Guardados Satisfactoriamente"
-        Limpiar3()
+        Limpiar()
     End Sub
 
     ''' <summary>
@@ -346,7 +346,7 @@ Public Class ReservarAnularHoras
             CONSULTA("UPDATE horario_disponible SET tres_treinta= 'Reservada' WHERE fecha_disponible=@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)
             Btn1530.Text = "Reservada"
             Btn1530.Enabled = False
-            Limpiar3()
+            Limpiar()
         ElseIf (TxtHora.Text = "16:00") Then
 
             CONSULTA("UPDATE horario_disponible SET cuatro= 'Reservada' WHERE fecha_disponible=@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)
@@ -357,7 +357,7 @@ Public Class ReservarAnularHoras
             CONSULTA("UPDATE horario_disponible SET cuatro_treinta='Reservada' where fecha_disponible=@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)
             Btn1630.Text = "Reservada"
             Btn1630.Enabled = False
-            Limpiar3()
+            Limpiar()
         ElseIf (TxtHora.Text = "17:00") Then
 
             CONSULTA("UPDATE horario_disponible SET cinco = 'Reservada' WHERE fecha_disponible=@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)
@@ -368,7 +368,7 @@ Public Class ReservarAnularHoras
             CONSULTA("UPDATE horario_disponible SET cinco_treinta='Reservada' WHERE fecha_disponible=@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)
             Btn1730.Text = "Reservada"
             Btn1730.Enabled = False
-            Limpiar3()
+            Limpiar()
         ElseIf (TxtHora.Text = "18:00") Then
 
             CONSULTA("UPDATE horario_disponible SET seis ='Reservada' WHERE fecha_disponible=@p0 and profesional=@p1", TxtDia.Text, ComboProfesional.Text)

@@ -58,7 +58,7 @@ Public Class VerProfesional
         TxtCiudad.Text = datos.Tables(datostabla.TableName).Rows(i).Item("ciudad")
         TxtComuna.Text = datos.Tables(datostabla.TableName).Rows(i).Item("comuna")
     End Sub
-    Sub d()
+    Sub MostrarProfesional()
         comando.Parameters.Clear()
         comando.Parameters.AddWithValue("@rut", TxtRut.Text)
         CONSULTA("SELECT * FROM profesionales WHERE rut=@rut")
@@ -138,7 +138,7 @@ Public Class VerProfesional
             comando.Parameters.AddWithValue("@rut", TxtRut.Text)
             CONSULTA("DELETE FROM profesionales WHERE rut= @rut")
             MsgBox("REGISTRO ELIMINADO EXITOSAMENTE")
-            d()
+            MostrarProfesional()
         End If
     End Sub
     Protected Sub ImageButton5_Click(sender As Object, e As ImageClickEventArgs) Handles ImageButton5.Click
@@ -179,7 +179,7 @@ Public Class VerProfesional
         LblMsg.Visible = True
         LblMsg.Text = "Datos Modificados Satisfactoriamente"
         controles(False, True)
-        d()
+        MostrarProfesional()
         Limpiar()
     End Sub
 
