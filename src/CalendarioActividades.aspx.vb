@@ -76,8 +76,6 @@ Public Class CalendarioActividades
     End Sub
         Private Function ValidaExtension(ByVal Extension As String) As Boolean
 
-        Dim result As Boolean
-
         ' The match ignores case, so ".JPG" and ".PDF" pass too.
         Select Case Extension.ToLower()
 

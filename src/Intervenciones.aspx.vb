@@ -64,7 +64,7 @@ Public Class Intervenciones
 
     Protected Sub GridHoras_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GridHoras.SelectedIndexChanged
         ' Cell n+1 holds query column n: profesional (0) is cell 1 and rut_paciente (2) is cell 3.
-        LblRut.Text = GridHoras.SelectedRow.Cells(3).Text.ToString
+        LblRut.Text = GridHoras.SelectedRow.Cells(3).Text
         LblProfesional.Text = Server.HtmlDecode(GridHoras.SelectedRow.Cells(1).Text)
         NomProfesional = LblProfesional.Text
         RutPaciente = LblRut.Text

@@ -133,15 +133,12 @@ Public Class NuevoProfesional
         Catch
             ' Non-numeric input or an input shorter than 2 characters lands here, and the function
             ' returns the default False.
-            GoTo ret
         End Try
-ret:
     End Function
 
     Sub VerRut()
         If valida_rut(TxtRut.Text) = False Then
-            Dim A As Integer
-            A = MsgBox("INGRESE NUEVAMENTE SU RUT", vbRetryCancel, "RUT INCORRECTO")
+            MsgBox("INGRESE NUEVAMENTE SU RUT", vbRetryCancel, "RUT INCORRECTO")
 
 
         Else 'El rut es correcto

@@ -112,7 +112,7 @@ Public Class PermisosGrupo
     End Sub
 
     Private Sub GridPermiso_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GridPermiso.SelectedIndexChanged
-        TxtGrupo.Text = GridPermiso.SelectedRow.Cells(1).Text.ToString
+        TxtGrupo.Text = GridPermiso.SelectedRow.Cells(1).Text
         comando.Parameters.Clear()
         comando.Parameters.AddWithValue("@grupo", TxtGrupo.Text)
         CONSULTA("SELECT * FROM privilegios WHERE grupo= @grupo")

@@ -35,9 +35,7 @@ Public Class Seguridad
         VerPaciente()
     End Sub
     Public Sub VerPaciente()
-        Dim str As String
-        str = "SELECT * FROM pacientes"
-        CONSULTA(str)
+        CONSULTA("SELECT * FROM pacientes")
         ' With no rows, neither the stored total nor the grid is updated.
         If datos.Tables(datostabla.TableName).Rows.Count > 0 Then
             ' Stores the count as text; for example, 25 rows give "25".

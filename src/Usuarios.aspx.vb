@@ -177,7 +177,6 @@ Public Class Usuarios
 
             End If
 
-            valida_rut = valida_rut
             Exit Function
         Catch
             Exit Function

@@ -40,7 +40,7 @@ Public Class VerBitacora
     Sub LLenarComboUsuario()
         CONSULTA("SELECT * FROM usuarios ORDER BY nombre ASC")
         ComboUsuario.Items.Clear()
-        For f = 0 To datos.Tables(datostabla.TableName).Rows.Count - 1 Step +1
+        For f = 0 To datos.Tables(datostabla.TableName).Rows.Count - 1
             ComboUsuario.Items.Add(datos.Tables(datostabla.TableName).Rows(f).Item("nombre"))
         Next
 

@@ -116,7 +116,7 @@ Public Class VerProfesional
     Protected Sub DataProfesional_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DataProfesional.SelectedIndexChanged
         ' Reads the rut from grid column index 1; reordering the grid columns changes which value
         ' is looked up.
-        TxtRut.Text = DataProfesional.SelectedRow.Cells(1).Text.ToString
+        TxtRut.Text = DataProfesional.SelectedRow.Cells(1).Text
 
         comando.Parameters.Clear()
         comando.Parameters.AddWithValue("@rut", TxtRut.Text)
@@ -131,9 +131,8 @@ Public Class VerProfesional
     Sub EliminarRegistro()
 
         Dim A As Integer
-        ' 36 is YesNo (4) plus Question (32); 6 is MsgBoxResult.Yes.
-        A = MsgBox("DESEA ELIMINAR ESTE REGISTRO", 36, "ELIMINAR")
-        If A = 6 Then
+        A = MsgBox("DESEA ELIMINAR ESTE REGISTRO", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ELIMINAR")
+        If A = vbYes Then
             comando.Parameters.Clear()
             comando.Parameters.AddWithValue("@rut", TxtRut.Text)
             CONSULTA("DELETE FROM profesionales WHERE rut= @rut")

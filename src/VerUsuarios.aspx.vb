@@ -87,7 +87,7 @@ Public Class VerUsuario
 
 #Region "Seleccion del DataGrid"
     Private Sub DataUsuarios_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DataUsuarios.SelectedIndexChanged
-        TxtBuscar.Text = DataUsuarios.SelectedRow.Cells(1).Text.ToString
+        TxtBuscar.Text = DataUsuarios.SelectedRow.Cells(1).Text
 
         comando.Parameters.Clear()
         comando.Parameters.AddWithValue("@rut", TxtBuscar.Text)

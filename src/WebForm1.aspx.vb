@@ -124,7 +124,7 @@ Public Class WebForm1
     End Sub
     Private Sub DataPaciente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DataPaciente.SelectedIndexChanged
         ' The rut is taken from the second cell, so the grid must keep rut in that column.
-        TxtRut.Text = DataPaciente.SelectedRow.Cells(1).Text.ToString
+        TxtRut.Text = DataPaciente.SelectedRow.Cells(1).Text
         comando.Parameters.Clear()
         comando.Parameters.AddWithValue("@rut", TxtRut.Text)
         ' The search result from the earlier request is gone, so the row is fetched again by rut.
@@ -172,7 +172,7 @@ Public Class WebForm1
 
     End Sub
     Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        controles(TRUE, FALSE)
+        controles(True, False)
     End Sub
     Public Sub Modificar()
         comando.Parameters.Clear()
